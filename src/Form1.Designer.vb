@@ -123,6 +123,7 @@ Partial Class Form1
         Me.txtSimpleBreakEven = New System.Windows.Forms.TextBox()
         Me.Chart3 = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.Label44 = New System.Windows.Forms.Label()
+        Me.btnChart = New System.Windows.Forms.Button()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Chart1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -948,11 +949,21 @@ Partial Class Form1
         Me.Label44.TabIndex = 101
         Me.Label44.Text = "Simple break-even chart: costs (red); benefits (green) (€)"
         '
+        'btnChart
+        '
+        Me.btnChart.Location = New System.Drawing.Point(1740, 25)
+        Me.btnChart.Name = "btnChart"
+        Me.btnChart.Size = New System.Drawing.Size(170, 60)
+        Me.btnChart.TabIndex = 102
+        Me.btnChart.Text = "Redraw chart from the boxes"
+        Me.btnChart.UseVisualStyleBackColor = True
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1924, 877)
+        Me.Controls.Add(Me.btnChart)
         Me.Controls.Add(Me.Label44)
         Me.Controls.Add(Me.Chart3)
         Me.Controls.Add(Me.txtSimpleBreakEven)
@@ -1150,4 +1161,5 @@ Partial Class Form1
     Friend WithEvents txtSimpleBreakEven As TextBox
     Friend WithEvents Chart3 As DataVisualization.Charting.Chart
     Friend WithEvents Label44 As Label
+    Friend WithEvents btnChart As Button
 End Class

@@ -788,7 +788,7 @@ Public Class Form1
     ''' calculation, not the current inputs. Val reads each displayed integer back. The Gains bar
     ''' here adds the energy-saving and tax NPVs.
     ''' </summary>
-    Private Sub btnChart_Click(sender As Object, e As EventArgs)
+    Private Sub btnChart_Click(sender As Object, e As EventArgs) Handles btnChart.Click
 
         Dim allCostsNPV As Long
         Dim enSavNPV As Long
