@@ -3,8 +3,8 @@
 ' could not even be constructed, and NuGet serves no build of it for .NET Framework. Off Windows the
 ' .vbproj compiles this file in its place. It holds only the members that Form1 calls, and draws
 ' plainly: a Column series (the default) as bars from a zero line, a Point series as dots, each point
-' in its own colour where one is set, else its series' colour, and the axis titles. No legend, grid
-' or labels.
+' in its own colour where one is set, else its series' colour, a column's axis label under it, and
+' the axis titles. No legend or grid.
 Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum SeriesChartType
@@ -111,8 +111,8 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             Dim g As Graphics = e.Graphics
             Dim plot As New Rectangle(40, 10, Width - 55, Height - 50)
             If plot.Width < 1 OrElse plot.Height < 1 Then Return
+            Dim titles As New StringFormat With {.Alignment = StringAlignment.Center}
             If ChartAreas.Count > 0 Then
-                Dim titles As New StringFormat With {.Alignment = StringAlignment.Center}
                 g.DrawString(ChartAreas(0).AxisX.Title, Font, Brushes.Black, plot.Left + plot.Width / 2.0F, plot.Bottom + 20, titles)
                 Dim state = g.Save()
                 g.TranslateTransform(5, plot.Top + plot.Height / 2.0F)
@@ -148,6 +148,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                         If s.ChartType = SeriesChartType.Column Then
                             Dim half = CSng(plot.Width / (xMax - xMin) * 0.3)
                             g.FillRectangle(brush, x - half, Math.Min(y, toY(0)), 2 * half, Math.Abs(y - toY(0)))
+                            If p.AxisLabel <> "" Then g.DrawString(p.AxisLabel, Font, Brushes.Black, x, plot.Bottom + 3, titles)
                         Else
                             g.FillEllipse(brush, x - 3, y - 3, 6, 6)
                         End If
