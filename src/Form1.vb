@@ -188,9 +188,8 @@ Public Class Form1
         ' Monthly annuity factor. With discRate = 1 - 6/1200 = 0.995, (1 - 0.995^300)/(1 - 0.995)
         ' ≈ 155.5, so 103 a month for 300 months is worth about 16,000 today. The series runs over
         ' discRate^0 to discRate^299, so the first month is counted undiscounted. A discount rate
-        ' of 0 makes discRate 1 and the factor 0/0, and storing that NaN in the Long nPVEnSav
-        ' throws.
-        nPVEnSav = enCostTotSav * (1 - discRate ^ 300) / (1 - discRate)
+        ' of 0 makes discRate 1, and AnnuityFactor then gives the undiscounted 300 months.
+        nPVEnSav = enCostTotSav * AnnuityFactor(discRate, 300)
         txtNPVEnSav.Text = Int(nPVEnSav)
 
         'NPV of tax savings over 25 years via the energy efficiency improvement
@@ -198,7 +197,7 @@ Public Class Form1
         taxRedn = preRetCO2taxPM - postRetCO2TaxPM
         ' Same 300-month factor: 1.274 * 155.5 ≈ 198. taxRedn is negative when the retrofit raises
         ' the tax share counted here.
-        nPVTaxRedn = taxRedn * (1 - discRate ^ 300) / (1 - discRate)
+        nPVTaxRedn = taxRedn * AnnuityFactor(discRate, 300)
         txtNPVTaxRedn.Text = Int(nPVTaxRedn)
 
         'NPV of savings from 3-yearly rent increases over 25 years
@@ -213,7 +212,7 @@ Public Class Form1
         rentIncSerF = rentIncMnUp * (1 + rentIncrPC / 3600)         'for total of ALL the extra rent over 25 years, ie what you've received PLUS the NPV
         yearRentSer = rentIncSerF * Val(txtPreRetRent.Text)
         'This needs to be the above serial figure - when you add the two together you get the total
-        yearRentBenNPV = yearRentSer * (1 - discRate ^ 300) / (1 - discRate)
+        yearRentBenNPV = yearRentSer * AnnuityFactor(discRate, 300)
         txtNPVRentInc.Text = Int(yearRentBenNPV)
 
         'Energy efficiency costs subtract "anyway" costs
@@ -245,37 +244,28 @@ Public Class Form1
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
         loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
+        If loanIntRate = 0 Then loanIntPC = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
         txtMthlyRepay.Text = Math.Round(loanIntPC, 2)
         discRateAnn = Val(txtDiscRate.Text)
         discRate = 1 - discRateAnn / 1200
         ' Discounted over 12 * loanTerm months rather than a fixed 300: ≈ 155.5 * 116.92 ≈ 18,180
         ' with the defaults.
-        loanNPV = loanIntPC * (1 - discRate ^ (12 * loanTerm)) / (1 - discRate)                      'Total cost today of loan repayments
+        loanNPV = loanIntPC * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
         txtNPVMortg.Text = Int(loanNPV)
         ' upfrontCap is read back from the text box written above, so that assignment has to stay
         ' earlier. It gets the rounded Long shown there, e.g. 32000 - 20000 - 10000 = 2000.
         upfrontCap = Val(txtOwnUpFront.Text)
         netAltIntRate = Val(txtAltIntRate.Text)
         discRateAnn = Val(txtDiscRate.Text)
-        ' Despite the name, this is the gap in annual percentage points between the alternative
-        ' return and the discount rate: 7.5 - 6 = 1.5.
-        altIntPerMnth = netAltIntRate - discRateAnn
         'ENTER THE RATE YOU'D BE PREPARED TO GET ON AN OPPORTUNITY COST
-        altDiscRate = 1 - altIntPerMnth / 1200
-        ' Same geometric-series form as the energy NPV, but built on the rate gap. Both parts are
-        ' evaluated before the zero test, so with a zero gap the denominator is 0 but is never
-        ' used.
-        Dim altDiscNumer As Double = 1 - (altDiscRate ^ 300)
-        Dim altDiscDenom As Double = 1 - altDiscRate
         'Opportunity costs, expressed as NPV                                'This gives the cost today of what you could have got for it        
-        If altIntPerMnth = 0 Then
-            ' This branch is needed because a zero gap makes altDiscRate 1 and altDiscDenom 0,
-            ' which would give 0/0. With a 1.5 gap, altDiscRate = 0.99875, the factor is about
-            ' 250, and 2000 * 1.5/1200 * 250 ≈ 626. A return below the discount rate gives a
-            ' negative opportunity cost.
+        If netAltIntRate = 0 Then
             oppCostsNPV = 0
         Else
-            oppCostsNPV = upfrontCap * altIntPerMnth / 1200 * altDiscNumer / altDiscDenom
+            ' The same formula as in btnRecalcuate_Click: the alternative return on the up-front
+            ' capital each month, discounted with the personal rate over 300 months: 2000 *
+            ' 7.5/1200 * 155.5 ≈ 1944. A zero alternative return gives no opportunity cost.
+            oppCostsNPV = upfrontCap * netAltIntRate / 1200 * AnnuityFactor(discRate, 300)
         End If
         txtOppCosts.Text = Int(oppCostsNPV)
         ' Sum of the three cost parts. Its negative is the Costs bar in Chart1.
@@ -340,7 +330,8 @@ Public Class Form1
 
         ' Cumulative month-by-month comparison. The up-front capital and the opportunity cost
         ' count in full from month 1, while rent, tax and loan payments build up with the same
-        ' monthly discount factor. Both series are cleared so each run draws only its own points.
+        ' monthly discount factor, the loan payments only until the end of the term. Both series
+        ' are cleared so each run draws only its own points.
         n = 0
         Chart2.Series("Series1").Points.Clear()
         Chart2.Series("Series2").Points.Clear()
@@ -350,15 +341,15 @@ Public Class Form1
         ' that case also ends with the 75-year text.
         While n < 1000
             n = n + 1
-            mthBenNPV = yearRentSer * (1 - discRate ^ n) / (1 - discRate)
-            mthCostNPV = taxRedn * (1 - discRate ^ n) / (1 - discRate)
+            mthBenNPV = yearRentSer * AnnuityFactor(discRate, n)
+            mthCostNPV = taxRedn * AnnuityFactor(discRate, n)
             accBenefits = mthBenNPV + mthCostNPV
 
             Chart2.Series("Series2").Points.AddXY(n, accBenefits)
             ' Points(0) is recoloured on every pass, so only the first point takes this colour.
             ' The rest keep the series colour set in the designer.
             Chart2.Series("Series2").Points(0).Color = Color.Green
-            accRentInc = loanIntPC * (1 - discRate ^ n) / (1 - discRate)
+            accRentInc = loanIntPC * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
             accAllInvest = accRentInc + oppCostsNPV + upfrontCap
             Chart2.Series("Series1").Points.AddXY(n, accAllInvest)
             Chart2.Series("Series1").Points(0).Color = Color.Red
@@ -411,17 +402,18 @@ Public Class Form1
         Dim allAnnRentInc As Single
         Dim allAnnRentIncC As Single
         allAnnRentInc = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
-        ' Annual rent rise as a percentage of enEffCosts: 12 * 140 / 32000 * 100 = 5.25, under the
-        ' limit of 8. With enEffCosts at 0 the ratio is infinite and the message shows. If the
-        ' rent is also unchanged the ratio is NaN and no message appears.
-        allAnnRentIncC = 12 * allAnnRentInc / enEffCosts * 100
+        ' Annual rent rise as a percentage of enEffCosts less subsidies, as Label8 explains: 12 *
+        ' 140 / 22000 * 100 ≈ 7.64, under the limit of 8. With those costs at 0 the ratio is
+        ' infinite and the message shows. If the rent is also unchanged the ratio is NaN and no
+        ' message appears.
+        allAnnRentIncC = 12 * allAnnRentInc / (enEffCosts - subsidies) * 100
         If allAnnRentIncC > 8.0 Then MsgBox("WARNING: You have increased the annual rent by " & Math.Round(allAnnRentIncC, 2) & "% of the energy-efficiency improvement costs,which is higher than the legally permissible maxmum.")
 
     End Sub
 
     ''' <summary>
     ''' Repeats the calculation from the current inputs, after checking every text box with
-    ''' IsNumeric. The combo boxes are not checked, and an unlisted fuel gives an intensity of 0.
+    ''' IsNumber. The combo boxes are not checked, and an unlisted fuel gives an intensity of 0.
     ''' </summary>
     Private Sub btnRecalcuate_Click(sender As Object, e As EventArgs) Handles btnRecalcuate.Click
         Dim daPreRetCO2 As Double
@@ -503,24 +495,24 @@ Public Class Form1
         Dim allAnnRentInc As Single
         Dim accTotalCosts As Double
 
-        ' IsNumeric follows the current culture, while Val only takes '.' as the decimal point.
-        ' Under a comma-decimal culture, '1,5' passes here but Val reads it as 1.
-        If Not IsNumeric(txtPreRetCons.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtPostRetCons.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtFloorArea.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtEnCost.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtPreRetRent.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtPostRetRent.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txt3YrRentIncr.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtDiscRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtCO2TaxRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtTotCost.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtAnyway.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtSubsidies.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtBorrowed.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtLoanTerm.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtLoanIntRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
-        If Not IsNumeric(txtAltIntRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        ' Val only takes '.' as the decimal point, so IsNumber checks by the same rule and refuses
+        ' '1,5', which Val would read as 1.
+        If Not IsNumber(txtPreRetCons.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtPostRetCons.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtFloorArea.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtEnCost.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtPreRetRent.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtPostRetRent.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txt3YrRentIncr.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtDiscRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtCO2TaxRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtTotCost.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtAnyway.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtSubsidies.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtBorrowed.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtLoanTerm.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtLoanIntRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
+        If Not IsNumber(txtAltIntRate.Text) Then MsgBox("Please put numbers only in the boxes.") : Exit Sub
 
         'In the energy saved calculations all units are per year unless otherwise noted!
 
@@ -534,7 +526,7 @@ Public Class Form1
 
         If comboPreRet.Text = "Gas" Then daPreRetCO2 = 0.182                  'Carbon intensity of energy sources in kg/kWh
         If comboPreRet.Text = "Oil" Then daPreRetCO2 = 0.245
-        If comboPreRet.Text = "Coal" Then daPreRetCO2 = 0.85
+        If comboPreRet.Text = "Coal" Then daPreRetCO2 = 0.8
         If comboPreRet.Text = "Wood pellets" Then daPreRetCO2 = 0
         If comboPreRet.Text = "Electricity" Then daPreRetCO2 = 0.4
 
@@ -542,7 +534,7 @@ Public Class Form1
 
         If comboPostRet.Text = "Gas" Then daPostRetCO2 = 0.182
         If comboPostRet.Text = "Oil" Then daPostRetCO2 = 0.245
-        If comboPostRet.Text = "Coal" Then daPostRetCO2 = 0.85
+        If comboPostRet.Text = "Coal" Then daPostRetCO2 = 0.8
         If comboPostRet.Text = "Wood pellets" Then daPostRetCO2 = 0
         If comboPostRet.Text = "Electricity" Then daPostRetCO2 = 0.4
 
@@ -599,13 +591,13 @@ Public Class Form1
         enCostTotSav = enSavPY / 300
         discRateAnn = Val(txtDiscRate.Text)                      'Changing the annual discount rate to a monthly one to match the monthly amounts in the energy savings total
         discRate = 1 - discRateAnn / 1200
-        nPVEnSav = enCostTotSav * (1 - discRate ^ 300) / (1 - discRate)
+        nPVEnSav = enCostTotSav * AnnuityFactor(discRate, 300)
         txtNPVEnSav.Text = Int(nPVEnSav)
 
         'NPV of tax savings over 25 years via the energy efficiency improvement
 
         taxRedn = preRetCO2taxPM - postRetCO2TaxPM
-        nPVTaxRedn = taxRedn * (1 - discRate ^ 300) / (1 - discRate)
+        nPVTaxRedn = taxRedn * AnnuityFactor(discRate, 300)
         txtNPVTaxRedn.Text = Int(nPVTaxRedn)
 
         'NPV of savings from 3-yearly rent increases over 25 years
@@ -617,7 +609,7 @@ Public Class Form1
         rentIncSerF = rentIncMnUp * (1 + rentIncrPC / 3600)         'for total of ALL the extra rent over 25 years, ie what you've received PLUS the NPV
         yearRentSer = rentIncSerF * Val(txtPreRetRent.Text)
         'This needs to be the above serial figure - when you add the two together you get the total
-        yearRentBenNPV = yearRentSer * (1 - discRate ^ 300) / (1 - discRate)
+        yearRentBenNPV = yearRentSer * AnnuityFactor(discRate, 300)
         txtNPVRentInc.Text = Int(yearRentBenNPV)
 
         'Energy efficiency costs subtract "anyway" costs
@@ -645,10 +637,11 @@ Public Class Form1
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
         loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
+        If loanIntRate = 0 Then loanIntPC = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
         txtMthlyRepay.Text = Math.Round(loanIntPC, 2)
         discRateAnn = Val(txtDiscRate.Text)
         discRate = 1 - discRateAnn / 1200
-        loanNPV = loanIntPC * (1 - discRate ^ (12 * loanTerm)) / (1 - discRate)                      'Total cost today of loan repayments
+        loanNPV = loanIntPC * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
         txtNPVMortg.Text = Int(loanNPV)
         ' As in Form1_Load, this depends on txtOwnUpFront having been written above.
         upfrontCap = Val(txtOwnUpFront.Text)
@@ -661,7 +654,7 @@ Public Class Form1
         Else
             ' Discounted with the personal rate over 300 months: 2000 * 7.5/1200 * 155.5 ≈ 1944. A
             ' zero alternative return gives no opportunity cost.
-            oppCostsNPV = upfrontCap * netAltIntRate / 1200 * (1 - (discRate ^ 300)) / (1 - discRate)
+            oppCostsNPV = upfrontCap * netAltIntRate / 1200 * AnnuityFactor(discRate, 300)
         End If
 
         txtOppCosts.Text = Int(oppCostsNPV)
@@ -723,13 +716,13 @@ Public Class Form1
         txtBreakEven.Text = ""
         While n < 1000
             n = n + 1
-            mthBenNPV = yearRentSer * (1 - discRate ^ n) / (1 - discRate)
-            mthCostNPV = taxRedn * (1 - discRate ^ n) / (1 - discRate)
+            mthBenNPV = yearRentSer * AnnuityFactor(discRate, n)
+            mthCostNPV = taxRedn * AnnuityFactor(discRate, n)
             accBenefits = mthBenNPV + mthCostNPV
 
             Chart2.Series("Series2").Points.AddXY(n, accBenefits)
             Chart2.Series("Series2").Points(0).Color = Color.Green
-            accRentInc = loanIntPC * (1 - discRate ^ n) / (1 - discRate)
+            accRentInc = loanIntPC * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
             accAllInvest = accRentInc + oppCostsNPV + upfrontCap
             Chart2.Series("Series1").Points.AddXY(n, accAllInvest)
             Chart2.Series("Series1").Points(0).Color = Color.Red
@@ -757,8 +750,9 @@ Public Class Form1
         Dim mthMinTaxRedn As Double
         Dim simpAllBenefs As Double
 
-        ' Same undiscounted check as in Form1_Load. The result text is left unchanged if no month
-        ' within 1000 crosses.
+        ' Same undiscounted check as in Form1_Load. The result box is cleared first, so it stays
+        ' empty if no month within 1000 crosses.
+        txtSimpleBreakEven.Text = ""
         While j < 1000
             j = j + 1
             mthFullRentBen = prentSerial * j
@@ -778,10 +772,26 @@ Public Class Form1
 
         allAnnRentInc = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
         ' Same ratio as in Form1_Load: an infinite ratio shows the message, and NaN does not.
-        allAnnRentIncC = 12 * allAnnRentInc / enEffCosts * 100
+        allAnnRentIncC = 12 * allAnnRentInc / (enEffCosts - subsidies) * 100
         If allAnnRentIncC > 8.0 Then MsgBox("WARNING: You have increased the annual rent by " & Math.Round(allAnnRentIncC, 2) & "% of the energy-efficiency improvement costs,which is higher than the legally permissible maxmum.")
 
     End Sub
+
+    ''' <summary>
+    ''' The monthly annuity factor, discRate^0 + ... + discRate^(months - 1). A discount rate of 0
+    ''' makes discRate 1, and the factor is then the number of months rather than 0/0.
+    ''' </summary>
+    Private Function AnnuityFactor(discRate As Double, months As Double) As Double
+        If discRate = 1 Then Return months
+        Return (1 - discRate ^ months) / (1 - discRate)
+    End Function
+
+    ''' <summary>
+    ''' IsNumeric by Val's rule, which reads '.' as the decimal point in every culture.
+    ''' </summary>
+    Private Function IsNumber(text As String) As Boolean
+        Return Double.TryParse(text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing)
+    End Function
 
     ''' <summary>
     ''' Rebuilds Chart1 from figures already shown in the text boxes, so it reflects the last

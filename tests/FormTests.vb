@@ -13,10 +13,10 @@ Public Class FormTests
                     "txtPreRetCO2taxPM", "1.53", "txtPostRetCO2TaxPM", "0.25", "txtCO2Redn25Y", "25",
                     "txtNPVEnSav", "16021", "txtNPVTaxRedn", "198", "txtNPVRentInc", "21866", "txtEnEffCosts", "32000",
                     "txtOwnUpFront", "2000", "txtMthlyRepay", "116.92", "txtMortgRepay", "45000", "txtNPVMortg", "18185",
-                    "txtOppCosts", "626", "txtNPVTotInv", "20812", "txtNPVLossGain", "1253", "Label26", "You make a net gain: (€)",
-                    "txtBreakEven", "150 months", "txtSimpleBreakEven", "156 months.")
-        Assert.Equal({"Costs -20812 HotPink", "Benefits 22065 Black", "Profit 1253 Green"}, Bars())
-        Assert.Equal(150, Points("Chart2", "Series2").Count)
+                    "txtOppCosts", "1944", "txtNPVTotInv", "22130", "txtNPVLossGain", "-65", "Label26", "You suffer a net loss: (€)",
+                    "txtBreakEven", "303 months", "txtSimpleBreakEven", "156 months.")
+        Assert.Equal({"Costs -22130 HotPink", "Benefits 22065 Black", "Loss -65 Red"}, Bars())
+        Assert.Equal(303, Points("Chart2", "Series2").Count)
         Assert.Equal(156, Points("Chart3", "Series2").Count)
     End Sub
 
@@ -34,7 +34,7 @@ Public Class FormTests
                     "txtNPVEnSav", "56946", "txtNPVTaxRedn", "1685", "txtNPVRentInc", "47586", "txtEnEffCosts", "45000",
                     "txtOwnUpFront", "10000", "txtMthlyRepay", "173.99", "txtMortgRepay", "51000", "txtNPVMortg", "28774",
                     "txtOppCosts", "9491", "txtNPVTotInv", "48265", "txtNPVLossGain", "1007",
-                    "txtBreakEven", "427 months", "txtSimpleBreakEven", "155 months.")
+                    "txtBreakEven", "290 months", "txtSimpleBreakEven", "155 months.")
         Assert.Equal({"Costs -48265 HotPink", "Benefits 49272 Black", "Profit 1007 Green"}, Bars())
     End Sub
 
@@ -44,7 +44,16 @@ Public Class FormTests
         Assert.Equal({NotNumbers}, Click("btnRecalcuate"))
         Fill("txtFloorArea", "80", "txtAltIntRate", "abc")
         Assert.Equal({NotNumbers}, Click("btnRecalcuate"))
-        AssertTexts("txtEnSaved", "70", "txtEnSav25Y", "140000", "txtOppCosts", "626", "txtNPVLossGain", "1253")
+        ' Val reads "7,5" as 7, so a decimal comma is refused too, in a culture that writes one.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Fill("txtAltIntRate", "7,5")
+            Assert.Equal({NotNumbers}, Click("btnRecalcuate"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        AssertTexts("txtEnSaved", "70", "txtEnSav25Y", "140000", "txtOppCosts", "1944", "txtNPVLossGain", "-65")
     End Sub
 
     <Fact>
@@ -75,21 +84,34 @@ Public Class FormTests
     Public Sub ProfitMonthIsMoreThan75YearsWhenCostsAreNeverCovered()
         Fill("txtPostRetRent", "490")
         Click("btnRecalcuate")
-        AssertTexts("txtBreakEven", "more than 75 years")
+        AssertTexts("txtBreakEven", "more than 75 years", "txtSimpleBreakEven", "")
         Assert.Equal(901, Points("Chart2", "Series1").Count)
     End Sub
 
     <Fact>
     Public Sub OwnCapitalWarningWhenLoanAndSubsidiesExceedTheCosts()
         Fill("txtSubsidies", "30000")
-        Assert.Equal({"Are you sure of your numbers? Your loan will more than cover the energy efficiency improvement costs"}, Click("btnRecalcuate"))
+        Assert.Equal({"Are you sure of your numbers? Your loan will more than cover the energy efficiency improvement costs",
+                      "WARNING: You have increased the annual rent by 84% of the energy-efficiency improvement costs,which is higher than the legally permissible maxmum."}, Click("btnRecalcuate"))
         AssertTexts("txtOwnUpFront", "-18000")
     End Sub
 
     <Fact>
-    Public Sub RentWarningAbove8PercentOfTheCosts()
-        Fill("txtPostRetRent", "720")
-        Assert.Equal({"WARNING: You have increased the annual rent by 9% of the energy-efficiency improvement costs,which is higher than the legally permissible maxmum."}, Click("btnRecalcuate"))
+    Public Sub RentWarningAbove8PercentOfTheCostsLessSubsidies()
+        Fill("txtPostRetRent", "650")
+        Assert.Equal({"WARNING: You have increased the annual rent by 9.27% of the energy-efficiency improvement costs,which is higher than the legally permissible maxmum."}, Click("btnRecalcuate"))
+    End Sub
+
+    <Fact>
+    Public Sub ZeroDiscountAndLoanRatesCountUndiscountedAndInterestFree()
+        Fill("txtDiscRate", "0")
+        Assert.Empty(Click("btnRecalcuate"))
+        AssertTexts("txtNPVEnSav", "30900", "txtNPVTaxRedn", "382", "txtNPVRentInc", "42175", "txtNPVMortg", "35075",
+                    "txtOppCosts", "3750", "txtNPVTotInv", "40825", "txtNPVLossGain", "1732", "txtBreakEven", "231 months")
+        Fill("txtLoanIntRate", "0")
+        Assert.Empty(Click("btnRecalcuate"))
+        AssertTexts("txtMthlyRepay", "66.67", "txtNPVMortg", "20000", "txtNPVTotInv", "25750", "txtNPVLossGain", "16807",
+                    "txtBreakEven", "77 months")
     End Sub
 
     <Fact>
