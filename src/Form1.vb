@@ -14,14 +14,11 @@ Public Class Form1
         Dim kgPostRetCO2 As Double
         Dim preRetTCO2PY As Double
         Dim postRetTCO2PY As Double
-        Dim CO2ReduPY As Long
         Dim CO2Redn25Y As Long
         Dim preRetCO2taxPM As Double
         Dim postRetCO2TaxPM As Double
         Dim preTaxPC As Double
         Dim postTaxPC As Double
-        Dim preRetEnCostPM As Double
-        Dim postRetEnCostPM As Double
         Dim taxRedn As Double
         Dim enSav25Y As Long                         'Total saving of energy usage over 25 years
         Dim enSavPY As Long
@@ -31,7 +28,6 @@ Public Class Form1
         Dim discRateAnn As Double
         Dim nPVEnSav As Long
         Dim nPVTaxRedn As Long
-        Dim nPV25YrsRntInc As Long
         Dim rentIncrPC As Double
         Dim prentSerial As Double
         Dim yearRentSer As Double
@@ -39,7 +35,6 @@ Public Class Form1
         Dim preRetCons As Long
         Dim postRetCons As Long
         Dim enSaved As Long
-        Dim costBenNPV As Long
         Dim co2TaxRate As Long
         Dim enEffCosts As Long
         Dim totCosts As Long
@@ -50,42 +45,26 @@ Public Class Form1
         Dim loanIntRate As Double
         Dim loanIntPC As Double
         Dim loanNPV As Double
-        Dim altIntRate As Double
         Dim netAltIntRate As Double
-        Dim altIntPerMnth As Double
-        Dim altDiscRate As Double
         Dim upfrontCap As Long
         Dim oppCostsNPV As Long
         Dim totMthPayts As Long
-        Dim propOwNPV As Long
         Dim ownerUpFrontCap As Long
-        Dim benSerFact As Double
         Dim yearRentBenNPV As Double
         Dim totInvNPV As Long
         Dim rentIncSerF As Double
         Dim netGain As Long
         Dim allCostsNPV As Long
         Dim allBenefitsNPV As Long
-        Dim losGainNPVM As Long
         Dim netPVGainM As Long
-        Dim annRentIncrC As Double
-        Dim annRent25YIncrNPV As Double
         Dim n As Integer
         Dim mthBenNPV As Double
         Dim mthCostNPV As Double
-        Dim allBenNPVM As Double
-        Dim allCostsNPVM As Double
-        Dim estMthsToBreakEven As Double
         Dim minNPVCosts As Long
-        Dim m As Integer
         Dim rentIncMnUp As Double
-        Dim accCosts As Double
         Dim accBenefits As Double
-        Dim mthsToBreakEven As Double
-        Dim rentIncrMnlyC As Double
         Dim accRentInc As Double
         Dim accAllInvest As Double
-        Dim accTotalCosts As Double
 
         'In the energy saved calculations all units are per year unless otherwise noted!
 
@@ -256,7 +235,6 @@ Public Class Form1
         ' earlier. It gets the rounded Long shown there, e.g. 32000 - 20000 - 10000 = 2000.
         upfrontCap = Val(txtOwnUpFront.Text)
         netAltIntRate = Val(txtAltIntRate.Text)
-        discRateAnn = Val(txtDiscRate.Text)
         'ENTER THE RATE YOU'D BE PREPARED TO GET ON AN OPPORTUNITY COST
         'Opportunity costs, expressed as NPV                                'This gives the cost today of what you could have got for it        
         If netAltIntRate = 0 Then
@@ -325,8 +303,6 @@ Public Class Form1
 
         'Estimated break even time in months
         'Break even occurs when profit becomes bigger than all the OG loan repayments and oppcosts - all of which have to be extracted from the rent increase
-
-        estMthsToBreakEven = CO2Redn25Y / 300                                    ' Gives monthly reduction of CO2 in tonnes
 
         ' Cumulative month-by-month comparison. The up-front capital and the opportunity cost
         ' count in full from month 1, while rent, tax and loan payments build up with the same
@@ -421,14 +397,11 @@ Public Class Form1
         Dim kgPostRetCO2 As Double
         Dim preRetTCO2PY As Double
         Dim postRetTCO2PY As Double
-        Dim CO2ReduPY As Long
         Dim CO2Redn25Y As Long
         Dim preRetCO2taxPM As Double
         Dim postRetCO2TaxPM As Double
         Dim preTaxPC As Double
         Dim postTaxPC As Double
-        Dim preRetEnCostPM As Double
-        Dim postRetEnCostPM As Double
         Dim taxRedn As Double
         Dim enSav25Y As Long                         'Total saving of energy usage over 25 years
         Dim enSavPY As Long
@@ -438,7 +411,6 @@ Public Class Form1
         Dim discRateAnn As Double
         Dim nPVEnSav As Long
         Dim nPVTaxRedn As Long
-        Dim nPV25YrsRntInc As Long
         Dim rentIncrPC As Double
         Dim prentSerial As Double
         Dim yearRentSer As Double
@@ -446,7 +418,6 @@ Public Class Form1
         Dim preRetCons As Long
         Dim postRetCons As Long
         Dim enSaved As Long
-        Dim costBenNPV As Long
         Dim co2TaxRate As Long
         Dim enEffCosts As Long
         Dim totCosts As Long
@@ -457,43 +428,28 @@ Public Class Form1
         Dim loanIntRate As Double
         Dim loanIntPC As Double
         Dim loanNPV As Double
-        Dim altIntRate As Double
         Dim netAltIntRate As Double
-        Dim altIntPerMnth As Double
         Dim upfrontCap As Long
         Dim oppCostsNPV As Long
         Dim totMthPayts As Long
-        Dim propOwNPV As Long
         Dim ownerUpFrontCap As Long
-        Dim benSerFact As Double
         Dim yearRentBenNPV As Double
         Dim totInvNPV As Long
         Dim rentIncSerF As Double
         Dim netGain As Long
         Dim allCostsNPV As Long
         Dim allBenefitsNPV As Long
-        Dim losGainNPVM As Long
         Dim netPVGainM As Long
-        Dim annRentIncrC As Double
-        Dim annRent25YIncrNPV As Double
         Dim n As Integer
         Dim mthBenNPV As Double
         Dim mthCostNPV As Double
-        Dim allBenNPVM As Double
-        Dim allCostsNPVM As Double
-        Dim estMthsToBreakEven As Double
         Dim minNPVCosts As Long
-        Dim m As Integer
         Dim rentIncMnUp As Double
-        Dim accCosts As Double
         Dim accBenefits As Double
-        Dim mthsToBreakEven As Double
-        Dim rentIncrMnlyC As Double
         Dim accRentInc As Double
         Dim accAllInvest As Double
         Dim allAnnRentIncC As Single
         Dim allAnnRentInc As Single
-        Dim accTotalCosts As Double
 
         ' Val only takes '.' as the decimal point, so IsNumber checks by the same rule and refuses
         ' '1,5', which Val would read as 1.
@@ -646,8 +602,6 @@ Public Class Form1
         ' As in Form1_Load, this depends on txtOwnUpFront having been written above.
         upfrontCap = Val(txtOwnUpFront.Text)
         netAltIntRate = Val(txtAltIntRate.Text)
-        altIntPerMnth = (1 - (netAltIntRate / 1200))                       'Monthly factor of the alternative annual rate of return
-        discRateAnn = Val(txtDiscRate.Text)
 
         If netAltIntRate = 0 Then
             oppCostsNPV = 0
@@ -706,8 +660,6 @@ Public Class Form1
 
         'Estimated break even time in months
         'Break even occurs when profit becomes bigger than all the OG loan repayments and oppcosts - all of which have to be extracted from the rent increase
-
-        estMthsToBreakEven = CO2Redn25Y / 300                                    ' Gives monthly reduction of CO2 in tonnes
 
         ' Same month-by-month comparison as in Form1_Load, ending at month 901 at the latest.
         n = 0
