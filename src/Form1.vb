@@ -150,7 +150,7 @@ Public Class Form1
 
         ' Stored in a Long, so the result is rounded: (2.0384 - 1.0192) * 25 = 25.48 becomes 25.
         CO2Redn25Y = (preRetTCO2PY - postRetTCO2PY) * 25
-        txtCO2Redn25Y.Text = Int(CO2Redn25Y)
+        txtCO2Redn25Y.Text = CO2Redn25Y
 
         '********NET PRESENT VALUES FOR LANDLORD/LADY**********
 
@@ -169,7 +169,7 @@ Public Class Form1
         ' discRate^0 to discRate^299, so the first month is counted undiscounted. A discount rate
         ' of 0 makes discRate 1, and AnnuityFactor then gives the undiscounted 300 months.
         nPVEnSav = enCostTotSav * AnnuityFactor(discRate, 300)
-        txtNPVEnSav.Text = Int(nPVEnSav)
+        txtNPVEnSav.Text = nPVEnSav
 
         'NPV of tax savings over 25 years via the energy efficiency improvement
 
@@ -177,7 +177,7 @@ Public Class Form1
         ' Same 300-month factor: 1.274 * 155.5 ≈ 198. taxRedn is negative when the retrofit raises
         ' the tax share counted here.
         nPVTaxRedn = taxRedn * AnnuityFactor(discRate, 300)
-        txtNPVTaxRedn.Text = Int(nPVTaxRedn)
+        txtNPVTaxRedn.Text = nPVTaxRedn
 
         'NPV of savings from 3-yearly rent increases over 25 years
         'Note that there may be exceptions to this
@@ -219,7 +219,7 @@ Public Class Form1
         ' Simple interest on the full principal for the whole term: 20000 + 20000 * 5% * 25 =
         ' 45000. This is for display only; the NPV below uses the annuity payment.
         totMthPayts = borrowed + borrowed * loanIntRate / 100 * loanTerm
-        txtMortgRepay.Text = Int(totMthPayts)                                    'Total repaid on loan, interest inc.
+        txtMortgRepay.Text = totMthPayts                                    'Total repaid on loan, interest inc.
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
         loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
@@ -245,10 +245,10 @@ Public Class Form1
             ' 7.5/1200 * 155.5 ≈ 1944. A zero alternative return gives no opportunity cost.
             oppCostsNPV = upfrontCap * netAltIntRate / 1200 * AnnuityFactor(discRate, 300)
         End If
-        txtOppCosts.Text = Int(oppCostsNPV)
+        txtOppCosts.Text = oppCostsNPV
         ' Sum of the three cost parts. Its negative is the Costs bar in Chart1.
         totInvNPV = oppCostsNPV + upfrontCap + loanNPV
-        txtNPVTotInv.Text = Int(totInvNPV)
+        txtNPVTotInv.Text = totInvNPV
         ' Benefits here are the rent increase and the tax reduction only. The energy-saving NPV is
         ' displayed but not counted.
         netGain = yearRentBenNPV + nPVTaxRedn - oppCostsNPV - loanNPV - upfrontCap       'THIS IS THE IMPORTANT BIT!
@@ -256,19 +256,19 @@ Public Class Form1
         If netGain > 0 Then
             Label26.ForeColor = Color.Blue
             txtNPVLossGain.ForeColor = Color.Blue
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will make a gain of net present value (euros):"
         ElseIf netGain < 0 Then
             Label26.ForeColor = Color.Red
             txtNPVLossGain.ForeColor = Color.Red
             ' Shown as a positive amount; the label carries the sign.
             netGain = netGain * -1
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will make a loss of net present value (euros):"
         ElseIf netGain = 0 Then
             Label26.ForeColor = Color.Black
             txtNPVLossGain.ForeColor = Color.Black
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will break even on net present value (euros):"
         End If
 
@@ -333,7 +333,7 @@ Public Class Form1
             ' Strictly less than: a month where both sides are exactly equal does not count as
             ' break-even.
             If accAllInvest < mthCostNPV + mthBenNPV Then
-                txtBreakEven.Text = Int(n) & " months"
+                txtBreakEven.Text = n & " months"
                 Exit While
             ElseIf n > 900 Then
                 txtBreakEven.Text = "more than 75 years"
@@ -352,7 +352,6 @@ Public Class Form1
         Chart3.Series("Series1").Points.Clear()
         Chart3.Series("Series2").Points.Clear()
         Dim j As Integer = 0
-        Dim simpBreakEven As Integer
         Dim mthFullRentBen As Double
         Dim mthMinTaxRedn As Double
         Dim simpAllBenefs As Double
@@ -368,8 +367,7 @@ Public Class Form1
             Chart3.Series("Series1").Points.AddXY(j, accAnyway)            'Series1 is the COSTS line
             Chart3.Series("Series2").Points.AddXY(j, simpAllBenefs)      'Series 2 is the BENEFITS line
             If simpAllBenefs > accAnyway Then           'The first point where benefits become larger than the cost minus subsidies
-                simpBreakEven = j
-                txtSimpleBreakEven.Text = Int(simpBreakEven) & " months."
+                txtSimpleBreakEven.Text = j & " months."
                 Exit While
             End If
         End While
@@ -536,7 +534,7 @@ Public Class Form1
         txtPostRetCO2TaxPM.Text = Math.Round(postRetCO2TaxPM, 2)
 
         CO2Redn25Y = (preRetTCO2PY - postRetTCO2PY) * 25
-        txtCO2Redn25Y.Text = Int(CO2Redn25Y)
+        txtCO2Redn25Y.Text = CO2Redn25Y
 
         '********NET PRESENT VALUES FOR LANDLORD/LADY**********
 
@@ -548,13 +546,13 @@ Public Class Form1
         discRateAnn = Val(txtDiscRate.Text)                      'Changing the annual discount rate to a monthly one to match the monthly amounts in the energy savings total
         discRate = 1 - discRateAnn / 1200
         nPVEnSav = enCostTotSav * AnnuityFactor(discRate, 300)
-        txtNPVEnSav.Text = Int(nPVEnSav)
+        txtNPVEnSav.Text = nPVEnSav
 
         'NPV of tax savings over 25 years via the energy efficiency improvement
 
         taxRedn = preRetCO2taxPM - postRetCO2TaxPM
         nPVTaxRedn = taxRedn * AnnuityFactor(discRate, 300)
-        txtNPVTaxRedn.Text = Int(nPVTaxRedn)
+        txtNPVTaxRedn.Text = nPVTaxRedn
 
         'NPV of savings from 3-yearly rent increases over 25 years
         'Note that there may be exceptions to this
@@ -589,7 +587,7 @@ Public Class Form1
         loanTerm = Val(txtLoanTerm.Text)
         borrowed = Val(txtBorrowed.Text)
         totMthPayts = borrowed + borrowed * loanIntRate / 100 * loanTerm
-        txtMortgRepay.Text = Int(totMthPayts)                                    'Total repaid on loan, interest inc.
+        txtMortgRepay.Text = totMthPayts                                    'Total repaid on loan, interest inc.
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
         loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
@@ -611,26 +609,26 @@ Public Class Form1
             oppCostsNPV = upfrontCap * netAltIntRate / 1200 * AnnuityFactor(discRate, 300)
         End If
 
-        txtOppCosts.Text = Int(oppCostsNPV)
+        txtOppCosts.Text = oppCostsNPV
         totInvNPV = oppCostsNPV + upfrontCap + loanNPV
-        txtNPVTotInv.Text = Int(totInvNPV)
+        txtNPVTotInv.Text = totInvNPV
         netGain = yearRentBenNPV + nPVTaxRedn - oppCostsNPV - loanNPV - upfrontCap       'THIS IS THE IMPORTANT BIT!
 
         If netGain > 0 Then
             Label26.ForeColor = Color.Blue
             txtNPVLossGain.ForeColor = Color.Blue
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will make a gain of net present value (euros):"
         ElseIf netGain < 0 Then
             Label26.ForeColor = Color.Red
             txtNPVLossGain.ForeColor = Color.Red
             netGain = netGain * -1
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will make a loss of net present value (euros):"
         ElseIf netGain = 0 Then
             Label26.ForeColor = Color.Black
             txtNPVLossGain.ForeColor = Color.Black
-            txtNPVLossGain.Text = Int(netGain)
+            txtNPVLossGain.Text = netGain
             Label26.Text = "You will break even on net present value (euros):"
         End If
 
@@ -680,7 +678,7 @@ Public Class Form1
             Chart2.Series("Series1").Points(0).Color = Color.Red
 
             If accAllInvest < mthCostNPV + mthBenNPV Then
-                txtBreakEven.Text = Int(n) & " months"
+                txtBreakEven.Text = n & " months"
                 Exit While
             ElseIf n > 900 Then
                 txtBreakEven.Text = "more than 75 years"
@@ -697,7 +695,6 @@ Public Class Form1
         Chart3.Series("Series1").Points.Clear()
         Chart3.Series("Series2").Points.Clear()
         Dim j As Integer = 0
-        Dim simpBreakEven As Integer
         Dim mthFullRentBen As Double
         Dim mthMinTaxRedn As Double
         Dim simpAllBenefs As Double
@@ -713,8 +710,7 @@ Public Class Form1
             Chart3.Series("Series1").Points.AddXY(j, accAnyway)            'Series1 is the COSTS line
             Chart3.Series("Series2").Points.AddXY(j, simpAllBenefs)      'Series 2 is the BENEFITS line
             If simpAllBenefs > accAnyway Then           'The first point where benefits become larger than the cost minus subsidies
-                simpBreakEven = j
-                txtSimpleBreakEven.Text = Int(simpBreakEven) & " months."
+                txtSimpleBreakEven.Text = j & " months."
                 Exit While
             End If
         End While
