@@ -21,7 +21,7 @@ Public Class Form1
         Dim postTaxPC As Double
         Dim taxRedn As Double
         Dim enSav25Y As Long                         'Total saving of energy usage over 25 years
-        Dim enSavPY As Long
+        Dim enSav25YValue As Long
         Dim enCost As Double
         Dim enCostTotSav As Long
         Dim discRate As Double
@@ -29,7 +29,7 @@ Public Class Form1
         Dim nPVEnSav As Long
         Dim nPVTaxRedn As Long
         Dim rentIncrPC As Double
-        Dim prentSerial As Double
+        Dim mthRentIncr As Double
         Dim yearRentSer As Double
         Dim floorArea As Double
         Dim preRetCons As Long
@@ -43,7 +43,7 @@ Public Class Form1
         Dim borrowed As Long
         Dim loanTerm As Double
         Dim loanIntRate As Double
-        Dim loanIntPC As Double
+        Dim mthlyRepay As Double
         Dim loanNPV As Double
         Dim netAltIntRate As Double
         Dim upfrontCap As Long
@@ -59,7 +59,7 @@ Public Class Form1
         Dim netPVGainM As Long
         Dim n As Integer
         Dim mthBenNPV As Double
-        Dim mthCostNPV As Double
+        Dim mthTaxRednNPV As Double
         Dim minNPVCosts As Long
         Dim rentIncMnUp As Double
         Dim accBenefits As Double
@@ -157,10 +157,10 @@ Public Class Form1
         'NPV of energy saved over 25 years via the energy efficiency improvements
 
         enCost = Val(txtEnCost.Text)
-        ' Despite the name, this holds the 25-year money total: 140000 kWh * 0.22 = 30800.
-        enSavPY = enSav25Y * enCost                             'Monetary value at current energy prices of the saved energy total
+        ' The 25-year money total: 140000 kWh * 0.22 = 30800.
+        enSav25YValue = enSav25Y * enCost                             'Monetary value at current energy prices of the saved energy total
         ' Spread evenly over 300 months: 30800/300 ≈ 102.67, stored as 103.
-        enCostTotSav = enSavPY / 300
+        enCostTotSav = enSav25YValue / 300
         discRateAnn = Val(txtDiscRate.Text)                      'Changing the annual discount rate to a monthly one to match the monthly amounts in the energy savings total
         ' 1 - 6/1200 = 0.995.
         discRate = 1 - discRateAnn / 1200
@@ -183,11 +183,11 @@ Public Class Form1
         'Note that there may be exceptions to this
 
         rentIncrPC = Val(txt3YrRentIncr.Text)
-        prentSerial = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
+        mthRentIncr = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
         ' Dividing by the pre-retrofit rent and multiplying it back cancels out, so yearRentSer =
         ' (620 - 480) * (1 + 15/3600) ≈ 140.58 a month. A pre-retrofit rent of 0 turns it into
         ' NaN, and the later Long assignment to netGain throws.
-        rentIncMnUp = prentSerial / Val(txtPreRetRent.Text)
+        rentIncMnUp = mthRentIncr / Val(txtPreRetRent.Text)
         rentIncSerF = rentIncMnUp * (1 + rentIncrPC / 3600)         'for total of ALL the extra rent over 25 years, ie what you've received PLUS the NPV
         yearRentSer = rentIncSerF * Val(txtPreRetRent.Text)
         'This needs to be the above serial figure - when you add the two together you get the total
@@ -222,14 +222,14 @@ Public Class Form1
         txtMortgRepay.Text = totMthPayts                                    'Total repaid on loan, interest inc.
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
-        loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
-        If loanIntRate = 0 Then loanIntPC = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
-        txtMthlyRepay.Text = Math.Round(loanIntPC, 2)
+        mthlyRepay = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
+        If loanIntRate = 0 Then mthlyRepay = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
+        txtMthlyRepay.Text = Math.Round(mthlyRepay, 2)
         discRateAnn = Val(txtDiscRate.Text)
         discRate = 1 - discRateAnn / 1200
         ' Discounted over 12 * loanTerm months rather than a fixed 300: ≈ 155.5 * 116.92 ≈ 18,180
         ' with the defaults.
-        loanNPV = loanIntPC * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
+        loanNPV = mthlyRepay * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
         txtNPVMortg.Text = Int(loanNPV)
         ' upfrontCap is read back from the text box written above, so that assignment has to stay
         ' earlier. It gets the rounded Long shown there, e.g. 32000 - 20000 - 10000 = 2000.
@@ -318,21 +318,21 @@ Public Class Form1
         While n < 1000
             n = n + 1
             mthBenNPV = yearRentSer * AnnuityFactor(discRate, n)
-            mthCostNPV = taxRedn * AnnuityFactor(discRate, n)
-            accBenefits = mthBenNPV + mthCostNPV
+            mthTaxRednNPV = taxRedn * AnnuityFactor(discRate, n)
+            accBenefits = mthBenNPV + mthTaxRednNPV
 
             Chart2.Series("Series2").Points.AddXY(n, accBenefits)
             ' Points(0) is recoloured on every pass, so only the first point takes this colour.
             ' The rest keep the series colour set in the designer.
             Chart2.Series("Series2").Points(0).Color = Color.Green
-            accRentInc = loanIntPC * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
+            accRentInc = mthlyRepay * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
             accAllInvest = accRentInc + oppCostsNPV + upfrontCap
             Chart2.Series("Series1").Points.AddXY(n, accAllInvest)
             Chart2.Series("Series1").Points(0).Color = Color.Red
 
             ' Strictly less than: a month where both sides are exactly equal does not count as
             ' break-even.
-            If accAllInvest < mthCostNPV + mthBenNPV Then
+            If accAllInvest < mthTaxRednNPV + mthBenNPV Then
                 txtBreakEven.Text = n & " months"
                 Exit While
             ElseIf n > 900 Then
@@ -345,10 +345,10 @@ Public Class Form1
         'Simple break even does not take account of your need to pay back the loan + interest, nor of opportunity costs, nor discount rate
         'This just provides a reality-check, to show what a difficult economic proposition this is for the landlord/lady
 
-        Dim accAnyway As Long
+        Dim simpCosts As Long
         ' Cost line for the undiscounted check: total minus anyway minus subsidies, with the loan
         ' not subtracted. With the defaults: 52000 - 20000 - 10000 = 22000.
-        accAnyway = totCosts - anyway - subsidies
+        simpCosts = totCosts - anyway - subsidies
         Chart3.Series("Series1").Points.Clear()
         Chart3.Series("Series2").Points.Clear()
         Dim j As Integer = 0
@@ -361,12 +361,12 @@ Public Class Form1
         ' written and keeps its previous text.
         While j < 1000
             j = j + 1
-            mthFullRentBen = prentSerial * j
+            mthFullRentBen = mthRentIncr * j
             mthMinTaxRedn = taxRedn * j
             simpAllBenefs = mthFullRentBen + mthMinTaxRedn
-            Chart3.Series("Series1").Points.AddXY(j, accAnyway)            'Series1 is the COSTS line
+            Chart3.Series("Series1").Points.AddXY(j, simpCosts)            'Series1 is the COSTS line
             Chart3.Series("Series2").Points.AddXY(j, simpAllBenefs)      'Series 2 is the BENEFITS line
-            If simpAllBenefs > accAnyway Then           'The first point where benefits become larger than the cost minus subsidies
+            If simpAllBenefs > simpCosts Then           'The first point where benefits become larger than the cost minus subsidies
                 txtSimpleBreakEven.Text = j & " months."
                 Exit While
             End If
@@ -402,7 +402,7 @@ Public Class Form1
         Dim postTaxPC As Double
         Dim taxRedn As Double
         Dim enSav25Y As Long                         'Total saving of energy usage over 25 years
-        Dim enSavPY As Long
+        Dim enSav25YValue As Long
         Dim enCost As Double
         Dim enCostTotSav As Long
         Dim discRate As Double
@@ -410,7 +410,7 @@ Public Class Form1
         Dim nPVEnSav As Long
         Dim nPVTaxRedn As Long
         Dim rentIncrPC As Double
-        Dim prentSerial As Double
+        Dim mthRentIncr As Double
         Dim yearRentSer As Double
         Dim floorArea As Double
         Dim preRetCons As Long
@@ -424,7 +424,7 @@ Public Class Form1
         Dim borrowed As Long
         Dim loanTerm As Double
         Dim loanIntRate As Double
-        Dim loanIntPC As Double
+        Dim mthlyRepay As Double
         Dim loanNPV As Double
         Dim netAltIntRate As Double
         Dim upfrontCap As Long
@@ -440,7 +440,7 @@ Public Class Form1
         Dim netPVGainM As Long
         Dim n As Integer
         Dim mthBenNPV As Double
-        Dim mthCostNPV As Double
+        Dim mthTaxRednNPV As Double
         Dim minNPVCosts As Long
         Dim rentIncMnUp As Double
         Dim accBenefits As Double
@@ -541,8 +541,8 @@ Public Class Form1
         'NPV of energy saved over 25 years via the energy efficiency improvements
 
         enCost = Val(txtEnCost.Text)
-        enSavPY = enSav25Y * enCost                             'Monetary value at current energy prices of the saved energy total
-        enCostTotSav = enSavPY / 300
+        enSav25YValue = enSav25Y * enCost                             'Monetary value at current energy prices of the saved energy total
+        enCostTotSav = enSav25YValue / 300
         discRateAnn = Val(txtDiscRate.Text)                      'Changing the annual discount rate to a monthly one to match the monthly amounts in the energy savings total
         discRate = 1 - discRateAnn / 1200
         nPVEnSav = enCostTotSav * AnnuityFactor(discRate, 300)
@@ -558,8 +558,8 @@ Public Class Form1
         'Note that there may be exceptions to this
 
         rentIncrPC = Val(txt3YrRentIncr.Text)
-        prentSerial = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
-        rentIncMnUp = prentSerial / Val(txtPreRetRent.Text)
+        mthRentIncr = Val(txtPostRetRent.Text) - Val(txtPreRetRent.Text)
+        rentIncMnUp = mthRentIncr / Val(txtPreRetRent.Text)
         rentIncSerF = rentIncMnUp * (1 + rentIncrPC / 3600)         'for total of ALL the extra rent over 25 years, ie what you've received PLUS the NPV
         yearRentSer = rentIncSerF * Val(txtPreRetRent.Text)
         'This needs to be the above serial figure - when you add the two together you get the total
@@ -590,12 +590,12 @@ Public Class Form1
         txtMortgRepay.Text = totMthPayts                                    'Total repaid on loan, interest inc.
         'NPV of monthly repayments on loan
         'Changing the annual interest rate to a monthly one to match the monthly amounts in the energy savings total
-        loanIntPC = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
-        If loanIntRate = 0 Then loanIntPC = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
-        txtMthlyRepay.Text = Math.Round(loanIntPC, 2)
+        mthlyRepay = borrowed * loanIntRate / 1200 * ((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) / (((1 + (loanIntRate / 1200)) ^ (loanTerm * 12)) - 1)    'TABLE MORTGAGE monthly amount taking time value of money into account 
+        If loanIntRate = 0 Then mthlyRepay = borrowed / (loanTerm * 12)                'Interest-free: equal monthly parts
+        txtMthlyRepay.Text = Math.Round(mthlyRepay, 2)
         discRateAnn = Val(txtDiscRate.Text)
         discRate = 1 - discRateAnn / 1200
-        loanNPV = loanIntPC * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
+        loanNPV = mthlyRepay * AnnuityFactor(discRate, 12 * loanTerm)                     'Total cost today of loan repayments
         txtNPVMortg.Text = Int(loanNPV)
         ' As in Form1_Load, this depends on txtOwnUpFront having been written above.
         upfrontCap = Val(txtOwnUpFront.Text)
@@ -667,17 +667,17 @@ Public Class Form1
         While n < 1000
             n = n + 1
             mthBenNPV = yearRentSer * AnnuityFactor(discRate, n)
-            mthCostNPV = taxRedn * AnnuityFactor(discRate, n)
-            accBenefits = mthBenNPV + mthCostNPV
+            mthTaxRednNPV = taxRedn * AnnuityFactor(discRate, n)
+            accBenefits = mthBenNPV + mthTaxRednNPV
 
             Chart2.Series("Series2").Points.AddXY(n, accBenefits)
             Chart2.Series("Series2").Points(0).Color = Color.Green
-            accRentInc = loanIntPC * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
+            accRentInc = mthlyRepay * AnnuityFactor(discRate, Math.Min(n, 12 * loanTerm))
             accAllInvest = accRentInc + oppCostsNPV + upfrontCap
             Chart2.Series("Series1").Points.AddXY(n, accAllInvest)
             Chart2.Series("Series1").Points(0).Color = Color.Red
 
-            If accAllInvest < mthCostNPV + mthBenNPV Then
+            If accAllInvest < mthTaxRednNPV + mthBenNPV Then
                 txtBreakEven.Text = n & " months"
                 Exit While
             ElseIf n > 900 Then
@@ -690,8 +690,8 @@ Public Class Form1
         'Simple break even does not take account of your need to pay back the loan + interest, nor of opportunity costs, nor discount rate
         'This just provides a reality-check, to show what a difficult economic proposition this is for the landlord/lady
 
-        Dim accAnyway As Long
-        accAnyway = totCosts - anyway - subsidies
+        Dim simpCosts As Long
+        simpCosts = totCosts - anyway - subsidies
         Chart3.Series("Series1").Points.Clear()
         Chart3.Series("Series2").Points.Clear()
         Dim j As Integer = 0
@@ -704,12 +704,12 @@ Public Class Form1
         txtSimpleBreakEven.Text = ""
         While j < 1000
             j = j + 1
-            mthFullRentBen = prentSerial * j
+            mthFullRentBen = mthRentIncr * j
             mthMinTaxRedn = taxRedn * j
             simpAllBenefs = mthFullRentBen + mthMinTaxRedn
-            Chart3.Series("Series1").Points.AddXY(j, accAnyway)            'Series1 is the COSTS line
+            Chart3.Series("Series1").Points.AddXY(j, simpCosts)            'Series1 is the COSTS line
             Chart3.Series("Series2").Points.AddXY(j, simpAllBenefs)      'Series 2 is the BENEFITS line
-            If simpAllBenefs > accAnyway Then           'The first point where benefits become larger than the cost minus subsidies
+            If simpAllBenefs > simpCosts Then           'The first point where benefits become larger than the cost minus subsidies
                 txtSimpleBreakEven.Text = j & " months."
                 Exit While
             End If
@@ -863,7 +863,7 @@ Public Class Form1
         If borrowed > enEffCosts Then MsgBox("Warning: You are borrowing more than the energy efficiency improvement costs")
     End Sub
 
-    Private Sub TextBox2_TextChanged(sender As Object, e As EventArgs) Handles txtOwnUpFront.TextChanged
+    Private Sub txtOwnUpFront_TextChanged(sender As Object, e As EventArgs) Handles txtOwnUpFront.TextChanged
 
     End Sub
 
